@@ -448,4 +448,38 @@ ErrorHandle:
     End Sub
 
 
+    ''' <summary>
+    ''' 摂取カロリーの計算: over the ticked rows of the nine food grids, calories (column 0) times the
+    ''' quantity (column 3, one when empty), plus the calories typed in txtCalKei. The total is kept in
+    ''' lngSessyuCal and shown in txtSesyuCal. Returns False when it could not be computed.
+    ''' </summary>
+    Private Function subSessyuCalKeisan() As Boolean
+        On Error GoTo errRtn
+
+        Dim lngSuryou As Long
+
+        lngSessyuCal = 0
+        For Each dg As DataGridView In New DataGridView() {dgGohan1, dgGohan2, dgSusi1, dgSusi2, dgOkazu, dgMen, dgPan, dgKudamono, dgNomimono}
+            For iLoop As Integer = 0 To dg.RowCount - 1
+                If dg(1, iLoop).Value = True Then
+                    If Trim(dg(3, iLoop).Value & "") = "" Then
+                        lngSuryou = 1
+                    Else
+                        lngSuryou = CLng(dg(3, iLoop).Value)
+                    End If
+                    lngSessyuCal = lngSessyuCal + CLng(dg(0, iLoop).Value) * lngSuryou
+                End If
+            Next
+        Next
+        If Trim(txtCalKei.Text) <> "" Then
+            lngSessyuCal = lngSessyuCal + CLng(txtCalKei.Text)
+        End If
+        txtSesyuCal.Text = lngSessyuCal
+
+        Return True
+
+errRtn:
+        Return False
+    End Function
+
 End Class
