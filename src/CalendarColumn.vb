@@ -15,16 +15,20 @@ Public Class CalendarCell
     Inherits DataGridViewTextBoxCell
 
     ''' <summary>
-    ''' The picker opens on the cell's date, or on today when the cell holds none.
+    ''' The picker opens on the cell's date, or on today when the cell holds none. The text box
+    ''' cell's own InitializeEditingControl is not called: it puts a text box in the picker's place.
     ''' </summary>
     Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As DataGridViewCellStyle)
-        MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
         Dim ctl As CalendarEditingControl = CType(DataGridView.EditingControl, CalendarEditingControl)
+        ctl.EditingControlDataGridView = Nothing
+        ctl.ApplyCellStyleToEditingControl(dataGridViewCellStyle)
         If IsDate(Me.Value) Then
             ctl.Value = CDate(Me.Value)
         Else
             ctl.Value = Date.Today
         End If
+        ctl.EditingControlValueChanged = False
+        ctl.EditingControlDataGridView = DataGridView
     End Sub
 
     Public Overrides ReadOnly Property EditType() As Type

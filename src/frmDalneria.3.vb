@@ -29,7 +29,7 @@ Partial Public Class frmDalneria
     End Function
 
 
-    Private Sub btnSesyuCalClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSesyuCalClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSesyuCalClear.Click
         Dim iLoop As Integer
         ' On a grid with no rows, the loop runs zero times.
         For iLoop = 0 To dgGohan1.RowCount - 1
@@ -86,7 +86,7 @@ Partial Public Class frmDalneria
         m_me_owner.Activate()
     End Sub
 
-    Private Sub btnTojiru_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTojiru_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTojiru.Click
         Me.Hide()
         '摂取カロリー・消費カロリーを反映する。
         If bleSetCal() = False Then
@@ -138,7 +138,12 @@ errRtn:
     End Function
 
 
-    Private Sub txtKaji_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtWeight.TextChanged
+    Private Sub txtKaji_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtWeight.TextChanged, _
+            txtKaji01.TextChanged, txtKaji02.TextChanged, txtKaji03.TextChanged, txtKaji04.TextChanged, txtKaji05.TextChanged, txtKaji06.TextChanged, _
+            txtKaji07.TextChanged, txtKaji08.TextChanged, txtKaji09.TextChanged, txtKaji10.TextChanged, txtKaji11.TextChanged, txtKaji12.TextChanged, _
+            txtKaji13.TextChanged, txtKaji14.TextChanged, txtKaji15.TextChanged, txtKaji16.TextChanged, txtKaji17.TextChanged, txtKaji18.TextChanged, _
+            txtKaji19.TextChanged, txtKaji20.TextChanged, txtKaji21.TextChanged, txtKaji22.TextChanged, txtKaji23.TextChanged, txtKaji24.TextChanged, _
+            txtKaji25.TextChanged
         Dim objctl As TextBox() = New TextBox() {txtKaji01, txtKaji02, txtKaji03, txtKaji04, txtKaji05, _
                                                  txtKaji06, txtKaji07, txtKaji08, txtKaji09, txtKaji10, _
                                                  txtKaji11, txtKaji12, txtKaji13, txtKaji14, txtKaji15, _

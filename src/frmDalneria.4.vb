@@ -2,9 +2,12 @@ Partial Public Class frmDalneria
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Wired only to txtWeight here, so a weight change rebuilds the Idou total from all 18 boxes.
+    ''' Each of the 18 boxes and the weight trigger this; a change rebuilds the Idou total from all boxes.
     ''' </summary>
-    Private Sub txtIdou_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtWeight.TextChanged
+    Private Sub txtIdou_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtWeight.TextChanged, _
+            txtIdou01.TextChanged, txtIdou02.TextChanged, txtIdou03.TextChanged, txtIdou04.TextChanged, txtIdou05.TextChanged, txtIdou06.TextChanged, _
+            txtIdou07.TextChanged, txtIdou08.TextChanged, txtIdou09.TextChanged, txtIdou10.TextChanged, txtIdou11.TextChanged, txtIdou12.TextChanged, _
+            txtIdou13.TextChanged, txtIdou14.TextChanged, txtIdou15.TextChanged, txtIdou16.TextChanged, txtIdou17.TextChanged, txtIdou18.TextChanged
         Dim Idou(17) As TextBox, n As Integer, i As Integer
 
         Idou(0) = txtIdou01
@@ -79,10 +82,12 @@ Partial Public Class frmDalneria
     End Sub
 
     ''' <summary>
-    ''' Only txtSports12, 13, 14, 17 and the weight trigger this. Values typed in the other Sports
-    ''' boxes are counted at the next trigger.
+    ''' Each of the 17 boxes and the weight trigger this; a change rebuilds the Sports total from all boxes.
     ''' </summary>
-    Private Sub txtSports_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSports14.TextChanged, txtSports13.TextChanged, txtSports12.TextChanged, txtSports17.TextChanged, txtWeight.TextChanged
+    Private Sub txtSports_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSports14.TextChanged, txtSports13.TextChanged, txtSports12.TextChanged, txtSports17.TextChanged, txtWeight.TextChanged, _
+            txtSports01.TextChanged, txtSports02.TextChanged, txtSports03.TextChanged, txtSports04.TextChanged, txtSports05.TextChanged, txtSports06.TextChanged, _
+            txtSports07.TextChanged, txtSports08.TextChanged, txtSports09.TextChanged, txtSports10.TextChanged, txtSports11.TextChanged, txtSports15.TextChanged, _
+            txtSports16.TextChanged
 
         Dim Sports(16) As TextBox, n As Integer, i As Integer
 
@@ -220,7 +225,7 @@ Partial Public Class frmDalneria
     ''' Clears every activity box and zeroes the three totals. The weight and intake boxes are left
     ''' as they are.
     ''' </summary>
-    Private Sub btnSyouhiCal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSyouhiCal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSyouhiCal.Click
         Dim Kaji(24) As TextBox
         Dim Idou(17) As TextBox
         Dim Sports(16) As TextBox
@@ -314,7 +319,7 @@ Partial Public Class frmDalneria
         subTotalSyouhiCal()
     End Sub
 
-    Private Sub btnKekka_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnKekka_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKekka.Click
         Dim lngSyohi As Long
         Dim lngSestu As Long
 
@@ -357,7 +362,7 @@ Write_Error_Trap:
 
     End Sub
 
-    Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
         'ヘルプ
         Dim str As String
         Dim Ret As Boolean
@@ -371,7 +376,7 @@ Write_Error_Trap:
         End If
     End Sub
 
-    Private Sub btnHonSaito_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnHonSaito_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHonSaito.Click
         Dim str As String
         Dim Ret As Boolean
 
@@ -384,7 +389,7 @@ Write_Error_Trap:
         End If
     End Sub
 
-    Private Sub btnDaietto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDaietto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDaietto.Click
         Dim str As String
         Dim Ret As Boolean
 
