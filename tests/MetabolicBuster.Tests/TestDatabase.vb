@@ -28,6 +28,7 @@ Friend Module TestDatabase
     ''' <summary>A new database, opened the way the program's start opens it.</summary>
     Public Sub OpenNewDatabase()
         NewDatabase()
+        gstrAppPath = AppDir
         Assert.True(bolfunIniRead())
         gsubCommOpenDatabase()
         Assert.True(gfunbleCommIsOpenDatabase())
