@@ -25,12 +25,11 @@ Public Class CalculatorTests
         frm.txtCalKei.Text = "100"
         frm.dgGohan1(3, 0).Value = "2"
         frm.dgGohan1(1, 0).Value = True     ' 子供用茶碗 160 × 2
-        frm.dgMen(1, 0).Value = True        ' no quantity: once
-        Dim lngMen As Long = frm.m_intMen(0)
-        Assert.Equal(CStr(320 + lngMen + 100), frm.txtSesyuCal.Text)
+        frm.dgMen(1, 1).Value = True        ' かけそば 320, no quantity: once
+        Assert.Equal(CStr(320 + 320 + 100), frm.txtSesyuCal.Text)
 
         frm.btnSesyuCalClear.PerformClick()
-        Assert.Equal({False, False}, {frm.dgGohan1(1, 0).Value, frm.dgMen(1, 0).Value})
+        Assert.Equal({False, False}, {frm.dgGohan1(1, 0).Value, frm.dgMen(1, 1).Value})
         Assert.Equal("100", frm.txtSesyuCal.Text)
         Close(frm)
     End Sub

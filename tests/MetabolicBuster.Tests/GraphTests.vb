@@ -15,7 +15,10 @@ Public Class GraphTests
         StoreKihon("太郎", "")
         Using dlg As New Dialogs(), frm As frmMain = OpenMain(#1/1/2026#, #1/7/2026#)
             Dim lstForms As New List(Of Form)
-            dlg.OnForm = Sub(f) lstForms.Add(f)
+            dlg.OnForm = Sub(f)
+                             lstForms.Add(f)
+                             f.Close()
+                         End Sub
             frm.btnHyopreview.PerformClick()
             Assert.Equal({"期間には「７日間以上で最大１８０日以内」を指定してください。"}, dlg.Messages)
             Assert.Empty(lstForms)
