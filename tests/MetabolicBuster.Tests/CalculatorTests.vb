@@ -1,5 +1,6 @@
 ''' <summary>J13–J16: the シーナ君 calorie calculator, opened from the main window.</summary>
 Public Class CalculatorTests
+    Implements IDisposable
 
     Private mfrmMain As frmMain
 
@@ -14,8 +15,8 @@ Public Class CalculatorTests
         Return Application.OpenForms.OfType(Of frmDalneria)().Single(Function(f) f.Visible)
     End Function
 
-    Private Sub Close(ByVal frm As frmDalneria)
-        frm.Dispose()
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Application.OpenForms.OfType(Of frmDalneria)().ToList().ForEach(Sub(f) f.Dispose())
         mfrmMain.Dispose()
     End Sub
 
@@ -31,7 +32,6 @@ Public Class CalculatorTests
         frm.btnSesyuCalClear.PerformClick()
         Assert.Equal({False, False}, {frm.dgGohan1(1, 0).Value, frm.dgMen(1, 1).Value})
         Assert.Equal("100", frm.txtSesyuCal.Text)
-        Close(frm)
     End Sub
 
     <Fact>
@@ -46,7 +46,6 @@ Public Class CalculatorTests
         frm.btnSyouhiCal.PerformClick()
         Assert.Equal({"", "", ""}, {frm.txtKaji01.Text, frm.txtIdou01.Text, frm.txtSports15.Text})
         Assert.Equal("0", frm.txtSyouhiCal.Text)
-        Close(frm)
     End Sub
 
     <Fact>
@@ -57,7 +56,6 @@ Public Class CalculatorTests
             Assert.Equal({"本日の体重を入力して下さい。"}, dlg.Messages)
             Assert.Equal("", frm.txtKaji02.Text)
         End Using
-        Close(frm)
     End Sub
 
     <Fact>
@@ -74,7 +72,6 @@ Public Class CalculatorTests
             frm.btnKekka.PerformClick()
             Assert.Equal("今日は200cal 消費できました。 目標数値は達成できましたか。", frm.txtKekka.Text)
         End Using
-        Close(frm)
     End Sub
 
     <Fact>
@@ -88,7 +85,6 @@ Public Class CalculatorTests
             Assert.Single(dlg.Messages)
             Assert.Equal({"1800", "300"}, {mfrmMain.dgMydata(9, 0).Value, mfrmMain.dgMydata(10, 0).Value})
         End Using
-        Close(frm)
     End Sub
 
 End Class
