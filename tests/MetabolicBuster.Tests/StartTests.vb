@@ -29,4 +29,15 @@ Public Class StartTests
         Assert.False(gfunbleCommIsOpenDatabase())
     End Sub
 
+    <Fact>
+    Public Sub SecondLaunchIsToldInTheRunningCopy()
+        Dim app As Object = Global.MetabolicBuster.My.MyProject.Application
+        Using dlg As New Dialogs()
+            GetType(ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnStartupNextInstance", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                .Invoke(app, {New ApplicationServices.StartupNextInstanceEventArgs(New Collections.ObjectModel.ReadOnlyCollection(Of String)({}), True)})
+            Application.DoEvents()
+            Assert.Equal({"すでに起動しています。"}, dlg.Messages)
+        End Using
+    End Sub
+
 End Class
