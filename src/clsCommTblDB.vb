@@ -62,54 +62,43 @@ Public MustInherit Class clsCommTblDB
     ''' row is handed to subExecuteSelectDataSet.
     ''' </summary>
     Public Function ExecuteSelect(Optional ByVal bleDataSet As Boolean = True) As Boolean
-        Dim strSQL As String = "", strTitle As String = "", strError As String = ""
-        subTblMakeSqlSelect(strSQL, strTitle, strError)
-        ExecuteSelect = funExecuteSelect(strSQL, strTitle, strError, bleDataSet)
+        ExecuteSelect = funExecuteSelect(AddressOf subTblMakeSqlSelect, bleDataSet)
     End Function
 
     Public Function ExecuteSelectSaibanCancel(Optional ByVal bleDataSet As Boolean = True) As Boolean
-        Dim strSQL As String = "", strTitle As String = "", strError As String = ""
-        subTblMakeSqlSelectSaibanCancel(strSQL, strTitle, strError)
-        ExecuteSelectSaibanCancel = funExecuteSelect(strSQL, strTitle, strError, bleDataSet)
+        ExecuteSelectSaibanCancel = funExecuteSelect(AddressOf subTblMakeSqlSelectSaibanCancel, bleDataSet)
     End Function
 
     Public Function ExecuteUpdate() As Boolean
-        Dim strSQL As String = "", strTitle As String = "", strError As String = ""
-        subTblMakeSqlUpdate(strSQL, strTitle, strError)
-        ExecuteUpdate = funExecuteNonQuery(strSQL, strTitle, strError)
+        ExecuteUpdate = funExecuteNonQuery(AddressOf subTblMakeSqlUpdate)
     End Function
 
     Public Function ExecuteUpdate2() As Boolean
-        Dim strSQL As String = "", strTitle As String = "", strError As String = ""
-        subTblMakeSqlUpdate2(strSQL, strTitle, strError)
-        ExecuteUpdate2 = funExecuteNonQuery(strSQL, strTitle, strError)
+        ExecuteUpdate2 = funExecuteNonQuery(AddressOf subTblMakeSqlUpdate2)
     End Function
 
     Public Function ExecuteUpdateCodeSaiban() As Boolean
-        Dim strSQL As String = "", strTitle As String = "", strError As String = ""
-        subTblMakeSqlUpdateCodeSaiban(strSQL, strTitle, strError)
-        ExecuteUpdateCodeSaiban = funExecuteNonQuery(strSQL, strTitle, strError)
+        ExecuteUpdateCodeSaiban = funExecuteNonQuery(AddressOf subTblMakeSqlUpdateCodeSaiban)
     End Function
 
     Public Function ExecuteInsert() As Boolean
-        Dim strSQL As String = "", strTitle As String = "", strError As String = ""
-        subTblMakeSqlInsert(strSQL, strTitle, strError)
-        ExecuteInsert = funExecuteNonQuery(strSQL, strTitle, strError)
+        ExecuteInsert = funExecuteNonQuery(AddressOf subTblMakeSqlInsert)
     End Function
 
     Public Function ExecuteDelete() As Boolean
-        Dim strSQL As String = "", strTitle As String = "", strError As String = ""
-        subTblMakeSqlDelete(strSQL, strTitle, strError)
-        ExecuteDelete = funExecuteNonQuery(strSQL, strTitle, strError)
+        ExecuteDelete = funExecuteNonQuery(AddressOf subTblMakeSqlDelete)
     End Function
 
     Public Function ExecuteDeleteAll() As Boolean
-        Dim strSQL As String = "", strTitle As String = "", strError As String = ""
-        subTblMakeSqlDeleteAll(strSQL, strTitle, strError)
-        ExecuteDeleteAll = funExecuteNonQuery(strSQL, strTitle, strError)
+        ExecuteDeleteAll = funExecuteNonQuery(AddressOf subTblMakeSqlDeleteAll)
     End Function
 
-    Private Function funExecuteSelect(ByVal strSQL As String, ByVal strTitle As String, ByVal strError As String, ByVal bleDataSet As Boolean) As Boolean
+    ''' <summary>The shape of the subTblMakeSql* subs that build a statement.</summary>
+    Private Delegate Sub MakeSql(ByRef strSQL As String, ByRef strTitle As String, ByRef strError As String)
+
+    Private Function funExecuteSelect(ByVal subMakeSql As MakeSql, ByVal bleDataSet As Boolean) As Boolean
+        Dim strSQL As String = "", strTitle As String = "", strError As String = ""
+        subMakeSql(strSQL, strTitle, strError)
         mvarExecuteRows = 0
         Try
             Using cmd As New System.Data.OleDb.OleDbCommand(strSQL, mvarDatabase.Cn)
@@ -129,7 +118,9 @@ Public MustInherit Class clsCommTblDB
         End Try
     End Function
 
-    Private Function funExecuteNonQuery(ByVal strSQL As String, ByVal strTitle As String, ByVal strError As String) As Boolean
+    Private Function funExecuteNonQuery(ByVal subMakeSql As MakeSql) As Boolean
+        Dim strSQL As String = "", strTitle As String = "", strError As String = ""
+        subMakeSql(strSQL, strTitle, strError)
         mvarExecuteRows = 0
         Try
             Using cmd As New System.Data.OleDb.OleDbCommand(strSQL, mvarDatabase.Cn)
