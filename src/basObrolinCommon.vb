@@ -708,7 +708,7 @@ Public Function gfunOplLastDay(ByVal strYear As String, ByVal strMonth As String
     End If
 
     ' intDay is 28 to 31.
-    intDay = DateAndTime.Day(dteChgdate)                                    '月末日のint値を返す
+    intDay = DateAndTime.Day(dteChgdate)                        '月末日のint値を返す
     dteRetDate = dteChgdate                                     '日付型を返す
     Return RETURN_DATE.RET_DATE_OK                              '戻り値に変換終了を返す
 
