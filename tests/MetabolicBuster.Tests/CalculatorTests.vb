@@ -9,8 +9,7 @@ Public Class CalculatorTests
         OpenNewDatabase()
         StoreKihon("太郎", "")
         StoreLog("2026/01/01", 70)
-        mfrmMain = New frmMain()
-        mfrmMain.Show()
+        mfrmMain = OpenMain()
         mfrmMain.btnDalneria.PerformClick()
         Return Application.OpenForms.OfType(Of frmDalneria)().Single(Function(f) f.Visible)
     End Function

@@ -2,8 +2,7 @@
 Public Class GraphTests
 
     Private Shared Function OpenMain(ByVal dteFrom As Date, ByVal dteTo As Date) As frmMain
-        Dim frm As New frmMain()
-        frm.Show()
+        Dim frm As frmMain = TestDatabase.OpenMain()
         frm.dtpFrom.Value = dteFrom
         frm.dtpTo.Value = dteTo
         Return frm

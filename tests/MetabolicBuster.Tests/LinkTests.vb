@@ -7,8 +7,7 @@ Public Class LinkTests
     Public Sub TipButtonsOpenTheirLocalPages()
         OpenNewDatabase()
         StoreKihon("太郎", "")
-        Using dlg As New Dialogs(), frm As New frmMain()
-            frm.Show()
+        Using dlg As New Dialogs(), frm As frmMain = OpenMain()
             For Each btn As Button In {frm.btnSupport, frm.btnTounyoubyou, frm.btnDiet, frm.btnKouketuatu, frm.btnBmi}
                 btn.PerformClick()
             Next
@@ -30,9 +29,8 @@ Public Class LinkTests
         Dim strLog As String = IO.Path.GetTempFileName()
         Dim strPath As String = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("BROWSER_STUB_LOG", strLog)
-        Using dlg As New Dialogs(), frm As New frmMain()
+        Using dlg As New Dialogs(), frm As frmMain = OpenMain()
             Try
-                frm.Show()
                 Environment.SetEnvironmentVariable("PATH", StubDir & IO.Path.PathSeparator & strPath)
                 frm.btnHelp.PerformClick()
                 frm.btnDalneria.PerformClick()

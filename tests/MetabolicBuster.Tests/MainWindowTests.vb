@@ -1,13 +1,6 @@
 ''' <summary>J5 main window, J6 diet period and goal, J7 daily log with its date column, J17 end.</summary>
 Public Class MainWindowTests
 
-    Private Shared Function OpenMain() As frmMain
-        Dim frm As New frmMain()
-        frm.Show()
-        Application.DoEvents()
-        Return frm
-    End Function
-
     ''' <summary>Focus leaves the log grid, as when a button is clicked.</summary>
     Private Shared Sub LeaveGrid(ByVal frm As frmMain)
         GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.dgMydata, {EventArgs.Empty})

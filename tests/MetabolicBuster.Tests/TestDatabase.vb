@@ -9,20 +9,20 @@ Imports Mono.Data.Sqlite
 Friend Module TestDatabase
 
     Public ReadOnly AppDir As String = IO.Path.GetDirectoryName(GetType(basMain).Assembly.Location)
+    Public ReadOnly DbFile As String = IO.Path.Combine(FileIO.SpecialDirectories.CurrentUserApplicationData, "MetabolicBuster.db")
 
     Public Function NewDatabase() As String
         gsubCommCloseDatabase()
         gstrMode = "0"
-        Dim strFile As String = IO.Path.Combine(FileIO.SpecialDirectories.CurrentUserApplicationData, "MetabolicBuster.db")
-        IO.File.Delete(strFile)
-        SqliteConnection.CreateFile(strFile)
-        Using cn As New SqliteConnection("Data Source=" & strFile)
+        IO.File.Delete(DbFile)
+        SqliteConnection.CreateFile(DbFile)
+        Using cn As New SqliteConnection("Data Source=" & DbFile)
             cn.Open()
             Using cmd As New SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(AppDir, "schema.sql")), cn)
                 cmd.ExecuteNonQuery()
             End Using
         End Using
-        Return strFile
+        Return DbFile
     End Function
 
     ''' <summary>A new database, opened the way the program's start opens it.</summary>
@@ -49,10 +49,18 @@ Friend Module TestDatabase
         Assert.True(row.ExecuteInsert())
     End Sub
 
+    ''' <summary>The main window, shown.</summary>
+    Public Function OpenMain() As frmMain
+        Dim frm As New frmMain()
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
     ''' <summary>Each row of the query as its columns joined by |.</summary>
     Public Function Rows(ByVal strSql As String) As List(Of String)
         Dim lst As New List(Of String)
-        Using cn As New SqliteConnection("Data Source=" & IO.Path.Combine(FileIO.SpecialDirectories.CurrentUserApplicationData, "MetabolicBuster.db"))
+        Using cn As New SqliteConnection("Data Source=" & DbFile)
             cn.Open()
             Using cmd As New SqliteCommand(strSql, cn), sdr As SqliteDataReader = cmd.ExecuteReader()
                 While sdr.Read()
