@@ -78,6 +78,7 @@ Public Class frmKihonJyohou
         Dim lngRisou As Single
 
         If funCheckControls() = True Then
+            Me.mbleFlg = True
             subSetDbDataFromControls()
 
             If mclsTblKihonJyohou.ExecuteUpdate = True Then
@@ -113,8 +114,6 @@ Public Class frmKihonJyohou
                 MsgBox("データの修正に失敗しました。" & vbCrLf & "もう一度最初からやり直してください。", MsgBoxStyle.Critical, "基本情報")
                 Me.Close()
             End If
-
-            Me.mbleFlg = True
         Else
             Me.mbleFlg = False
         End If

@@ -10,21 +10,7 @@ Public Class KihonJyohouTests
     End Sub
 
     <Fact>
-    Public Sub EmptyNameIsRefusedAndMarked()
-        NewDatabase()
-        Using dlg As New Dialogs(), frm As New frmKihonJyohou()
-            frm.Show()
-            Fill(frm, "")
-            frm.OK_Button.PerformClick()
-            Application.DoEvents()
-            Assert.Equal({"名前を入力して下さい。"}, dlg.Messages)
-            Assert.Equal(Drawing.Color.Pink, frm.txtName.BackColor)
-            Assert.Equal({"1|||"}, Rows("SELECT ID, Namae, Passwd, Age FROM t_metabolic1"))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub CompleteFormIsSavedAndOpensTheMainWindow()
+    Public Sub RefusedThenCompleteFormIsSavedOpensTheMainWindowAndEnds()
         NewDatabase()
         Dim strMainName As String = Nothing
         Using dlg As New Dialogs(), frm As New frmKihonJyohou()
@@ -33,10 +19,16 @@ Public Class KihonJyohouTests
                              f.Close()
                          End Sub
             frm.Show()
+            Fill(frm, "")
+            frm.OK_Button.PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"名前を入力して下さい。"}, dlg.Messages)
+            Assert.Equal(Drawing.Color.Pink, frm.txtName.BackColor)
+            Assert.Equal({"1|||"}, Rows("SELECT ID, Namae, Passwd, Age FROM t_metabolic1"))
             Fill(frm, "花子")
             frm.OK_Button.PerformClick()
             Assert.Equal("花子様", strMainName)
-            Assert.Empty(dlg.Messages)
+            Assert.True(frm.IsDisposed)
         End Using
         Assert.Equal({"1|花子|女性|160|abc|30"}, Rows("SELECT ID, Namae, Seibetu, Shintyou, Passwd, Age FROM t_metabolic1"))
     End Sub
