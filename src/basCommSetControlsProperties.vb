@@ -6,7 +6,7 @@ Module basCommSetControlsProperties
     ''' The ANSI entry point is used, so a string lParam is marshalled as an ANSI string. The window
     ''' handle is passed as a 32-bit integer.
     ''' </summary>
-    Private Declare Function SendMessage Lib "User32" Alias "SendMessageA" (ByVal hWnd As Integer, ByVal wMsg As Short, ByVal wParam As Short, <MarshalAs(UnmanagedType.AnsiBStr)> ByRef lParam As String) As Integer
+    Private Declare Function SendMessage Lib "User32" Alias "SendMessageA" (ByVal hWnd As Integer, ByVal wMsg As Short, ByVal wParam As Short, <MarshalAs(UnmanagedType.AnsiBStr)> ByVal lParam As String) As Integer
 
     Private Const LB_FINDSTRING As Short = &H18F
     Private Const CB_SHOWDROPDOWN As Short = &H14F
@@ -180,6 +180,7 @@ Module basCommSetControlsProperties
                     With CType(objControl, DataGridView)
                         .BackColor = Color.White
                         .ReadOnly = False
+                        .Enabled = True
                         .TabStop = True
                     End With
             End Select

@@ -970,6 +970,7 @@ Public Function gfunOplReplaceSection(ByVal strText As String, ByVal strCheck As
     Dim work3 As String
 
     Dim i As Short                   '置き換え箇所を探すループカウンタ
+    Dim intShift As Short            'strRetの位置がstrTextの位置からずれた文字数
 
     Dim isStart As Boolean          '置き換え範囲内かどうかのフラグ
 
@@ -983,11 +984,13 @@ Public Function gfunOplReplaceSection(ByVal strText As String, ByVal strCheck As
 
     strRet = strText                '検索開始文字格納
 
+    ' The counter walks strText, which the replacements leave unchanged; intShift carries each
+    ' position over to strRet, whose length changes when strReplace and strCheck differ.
     For i = 1 To intTextLen         '参照元の文字数処理
 
         ' With strStart empty, Mid returns "", which matches at once. The range then opens at the
         ' first character, and the counter steps back so position 1 is also checked for strCheck.
-        work2 = Mid(strRet, i, intStartLen)    '参照元文字列のカウンタ値から取り出す
+        work2 = Mid(strText, i, intStartLen)    '参照元文字列のカウンタ値から取り出す
 
         If isStart = False Then '置き換え範囲に入っていなければ
 
@@ -996,8 +999,8 @@ Public Function gfunOplReplaceSection(ByVal strText As String, ByVal strCheck As
                 ' step lands just after it. Example: "[[" found at 3 sets i to 4 and scanning
                 ' resumes at 5.
                 i = i + intStartLen - 1         'カウンタにStart文字列の文字数を加算し次ループ時にStart文字列の後ろはじめに位置を合わせる
-                ' From here on work2 is read at the length of strCheck, so one variable serves
-                ' both the marker match and the keyword match.
+                ' Until the range closes, work2 is read at the length of strCheck, so one
+                ' variable serves both the marker match and the keyword match.
                 intStartLen = Len(strCheck)      '以降は置き換え要素文字列の文字数分取り出す
                 isStart = True                  '開始フラグを立てる
             End If
@@ -1006,11 +1009,14 @@ Public Function gfunOplReplaceSection(ByVal strText As String, ByVal strCheck As
 
             ' An empty strStop leaves the range open to the end of the text.
             If intStopLen > 0 Then
-                work3 = Mid(strRet, i, intStopLen)
+                work3 = Mid(strText, i, intStopLen)
 
 
                 If work3 = strStop Then          '置き換え終了文字列を設定しているならば、終了文字列と一致している場合、開始フラグを戻す
                     isStart = False
+                    ' The next start marker is looked for at its own length. An empty strStart
+                    ' opens the range only once, at the first character.
+                    If strStart <> "" Then intStartLen = Len(strStart)
                 End If
 
             End If
@@ -1019,9 +1025,12 @@ Public Function gfunOplReplaceSection(ByVal strText As String, ByVal strCheck As
                 work2 = strReplace                  'work2に置き換えなおし
                 ' Example: "abXcd" with "X" found at 3 keeps "ab" before and "cd" after the
                 ' replacement.
-                work1 = Mid(strRet, 1, i - 1)       '検索開始文字の前まで格納
-                work3 = Mid(strRet, i + intCheckLen)    '検索終了文字の後格納
+                work1 = Mid(strRet, 1, i + intShift - 1)       '検索開始文字の前まで格納
+                work3 = Mid(strRet, i + intShift + intCheckLen)    '検索終了文字の後格納
                 strRet = work1 & strReplace & work3 '再セット
+                intShift = intShift + Len(strReplace) - intCheckLen
+                ' Scanning goes on after the replaced keyword.
+                If intCheckLen > 0 Then i = i + intCheckLen - 1
                 retVal = True                       '戻り値を変換処理を行ったに設定
             End If  '置き換え文字列ならば
 
@@ -1076,7 +1085,9 @@ Public Function gfunOplReplaceLastLeave(ByVal strText As String, ByVal strCheck 
         ' aligned, because each edit only changes text after the next position searched. Example:
         ' "a,b,c" with "," to ";" finds the last comma at 4, replaces the one at 2, and gives
         ' "a;b,c".
-        intWork = InStrRev(strText, strCheck, intWork - 1)     '前回の位置より前を後ろから検索
+        ' gfunOplSerchString also counts overlapping matches, so a match at position 1 can come
+        ' before the count is used up; nothing lies before it, and the loop ends below.
+        intWork = If(intWork > 1, InStrRev(strText, strCheck, intWork - 1), 0)     '前回の位置より前を後ろから検索
 
         If intWork <> 0 Then            '置き換え処理必要なら
             strLast = strReplace                '退避用文字列変数に、置き換え後文字列用変数を挿入
@@ -1161,7 +1172,7 @@ Public Function gfunOplMidB(ByVal str As String, ByVal Start As Integer, Optiona
 
     sRet = objEncodingShiftJIS.GetString(bytRet)      'バイト配列を Shift-JIS で文字列に戻す
 
-    iRetStrSize = Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(sRet) - Start + 1     '再計算
+    iRetStrSize = Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(sRet)     '再計算
 
     If Asc(Right(sRet, 1)) = 0 Then       '文字列の一番最後の文字のASCII値を確認して、それが0（空文字）だったら
         Return sRet.Substring(0, sRet.Length - 1)   '一文字減らしたものを返す
@@ -1199,12 +1210,15 @@ Public Function gfunstrReplacementString(ByRef strIn As String, ByRef strOld As 
     intWk1 = Len(strIn)
     intWk2 = Len(strOld)
 
-    For intWk = 1 To intWk1 - (intWk2 - 1)
+    ' A match appends strNew and skips the rest of strOld; any other position appends its one
+    ' character. An empty strOld matches nowhere.
+    For intWk = 1 To intWk1
         strIn1 = Mid(strIn, intWk, intWk2)
-        If strIn1 = strOld Then
-            gfunstrReplacementString = Mid(gfunstrReplacementString, 1, intWk) & strNew
+        If intWk2 > 0 And strIn1 = strOld Then
+            gfunstrReplacementString = gfunstrReplacementString & strNew
+            intWk = intWk + intWk2 - 1
         Else
-            gfunstrReplacementString = Mid(gfunstrReplacementString, 1, intWk) & strIn1
+            gfunstrReplacementString = gfunstrReplacementString & Mid(strIn, intWk, 1)
         End If
     Next intWk
 

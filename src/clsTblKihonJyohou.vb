@@ -253,7 +253,7 @@ Public Class clsTblKihonJyohou
 		
 		'２．ＳＱＬ文字列を作成する
 		strSQL = ""
-		strSQL = strSQL & "INSERT INTO t_metabolic1 VALUES ("
+		strSQL = strSQL & "INSERT INTO t_metabolic1 (ID, Namae, Seibetu, Shintyou, Passwd, Age) VALUES ("
 		strSQL = strSQL & " " & mvarID & " , "
 		strSQL = strSQL & "'" & Replace(mvarNamae, "'", "''") & "', "
 		strSQL = strSQL & "'" & Replace(mvarSeibetu, "'", "''") & "', "
@@ -421,7 +421,7 @@ L2:
 		Select Case intTableUpdateMode
 			Case C_Sql_Insert, C_Sql_Update 'インサート時処理はアップデートと同じ
 				'３．行ヘッダーの処理
-				If ExecuteUpdate = False Then
+				If ExecuteUpdate2 = False Then
 					funbleUpdateData2 = False
 					Exit Function
 				Else
@@ -440,7 +440,7 @@ L2:
 						objTblKihonJyohou.KikanTo = objTblKihonJyoho.KikanTo
 						objTblKihonJyohou.MokuhyoWeight = objTblKihonJyoho.MokuhyoWeight
 						'５．３ 更新処理
-						If objTblKihonJyohou.ExecuteUpdate = False Then
+						If objTblKihonJyohou.ExecuteUpdate2 = False Then
 							funbleUpdateData2 = False
 							GoTo L1
 						End If

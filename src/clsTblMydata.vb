@@ -264,7 +264,7 @@ Public Class clsTblMydata
 		
 		'SQL文を編集する
 		strSQL = ""
-		strSQL = strSQL & "UPDATE t_metabolic1 SET "
+		strSQL = strSQL & "UPDATE t_metabolic2 SET "
 		' A single quote in the text is doubled so it stays inside the SQL literal.
 		strSQL = strSQL & "Hiduke = '" & Replace(mvarHiduke, "'", "''") & "', "
 		strSQL = strSQL & "Taijyuu =  " & mvarTaijyuu & " , "
@@ -617,7 +617,7 @@ Err_Renamed:
 					blnResult = False
 				Else
 					objTblMydata.MyDataID = mvarMyDataID
-					If Not objTblMydata.ExecuteDeleteAll() Then
+					If Not objTblMydata.ExecuteDelete() Then
 						blnResult = False
 					End If
 				End If

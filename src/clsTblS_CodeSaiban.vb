@@ -368,6 +368,19 @@ SAIBAN_RETRY:
             Exit Function
         End If
 
+        ' The stored code steps back by one, so the code just issued is issued again next time.
+        Dim intTempCode As Integer
+        If mvarFieldKbn = 0 Then
+            If gfunOplChgLong(Microsoft.VisualBasic.Right(mvarFieldCode, mvarFieldLength), intTempCode, Integer.MinValue, Integer.MaxValue) <> RETURN_NUM.RET_NUM_OK Then
+                ExecuteCodeSaibanCancel = False
+                Exit Function
+            End If
+            mvarFieldCode = Microsoft.VisualBasic.Format(intTempCode - 1, funstrGetFormatString())
+        Else
+            mvarFieldCodeSeq = mvarFieldCodeSeq - 1
+            mvarFieldCode = Microsoft.VisualBasic.Format(mvarFieldCodeSeq, "")
+        End If
+
         If ExecuteUpdateCodeSaiban() = False Then
             ExecuteCodeSaibanCancel = False
             Exit Function
@@ -410,6 +423,7 @@ SAIBAN_RETRY:
             ' Sequence types use no format string, so the code is the plain number with no
             ' padding.
             intTempCode = mvarFieldCodeSeq + 1
+            mvarFieldCodeSeq = intTempCode
         End If
 
         Select Case mvarFieldName

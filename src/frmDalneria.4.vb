@@ -162,15 +162,13 @@ Partial Public Class frmDalneria
     ''' Correction factor by sex and age, multiplied into every Idou and Sports item.
     ''' </summary>
     Private Function funGetHoseikeisu() As Single
-        Dim strAge As String
+        Dim strAge As Double
 
         ' Only the exact string 男性 picks this table. Any other value, including empty, uses the
         ' second one.
         If gstrSex = "男性" Then
-            strAge = gstrAge
-            ' gstrAge is compared as text, character by character, so the bands match their
-            ' numbers only for two-digit ages. "35" returns 0.96 here, while "5" ends in the last
-            ' branch and "100" in the first.
+            strAge = Val(gstrAge)
+            ' The age is compared as a number: "35" returns 0.96 here, "5" 1.06 and "100" 0.89.
             If strAge <= CStr(18) Then
                 Return 1.06
             ElseIf strAge = CStr(19) Then
@@ -194,7 +192,7 @@ Partial Public Class frmDalneria
                 Return 0.89
             End If
         Else
-            strAge = gstrAge
+            strAge = Val(gstrAge)
             If strAge <= CStr(18) Then
                 Return 0.95
             ElseIf strAge = CStr(19) Then

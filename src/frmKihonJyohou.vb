@@ -282,7 +282,7 @@ Public Class frmKihonJyohou
     ''' <param name="strErrMessage"></param>
     ''' <param name="objErrorObject"></param>
     ''' <remarks></remarks>
-    Private Sub subCheckName(ByRef bleReturn As Boolean, ByRef strErrMessage As String, ByVal objErrorObject As Object)
+    Private Sub subCheckName(ByRef bleReturn As Boolean, ByRef strErrMessage As String, ByRef objErrorObject As Object)
         Dim strEditValue As String
 
         '前後のスペースを削除
@@ -317,7 +317,7 @@ Public Class frmKihonJyohou
     ''' <param name="strErrMessage"></param>
     ''' <param name="objErrorObject"></param>
     ''' <remarks></remarks>
-    Private Sub subCheckSex(ByRef bleReturn As Boolean, ByRef strErrMessage As String, ByVal objErrorObject As Object)
+    Private Sub subCheckSex(ByRef bleReturn As Boolean, ByRef strErrMessage As String, ByRef objErrorObject As Object)
         Dim strEditValue As String
 
         '前後のスペースを削除
@@ -345,7 +345,7 @@ Public Class frmKihonJyohou
     ''' <param name="strErrMessage"></param>
     ''' <param name="objErrorObject"></param>
     ''' <remarks></remarks>
-    Private Sub subCheckShintyou(ByRef bleReturn As Boolean, ByRef strErrMessage As String, ByVal objErrorObject As Object)
+    Private Sub subCheckShintyou(ByRef bleReturn As Boolean, ByRef strErrMessage As String, ByRef objErrorObject As Object)
         Dim strEditValue As String
 
         '前後のスペースを削除
@@ -389,7 +389,7 @@ Public Class frmKihonJyohou
     ''' <param name="strErrMessage"></param>
     ''' <param name="objErrorObject"></param>
     ''' <remarks></remarks>
-    Private Sub subCheckAge(ByRef bleReturn As Boolean, ByRef strErrMessage As String, ByVal objErrorObject As Object)
+    Private Sub subCheckAge(ByRef bleReturn As Boolean, ByRef strErrMessage As String, ByRef objErrorObject As Object)
         Dim strEditValue As String
 
         '前後のスペースを削除
@@ -441,7 +441,7 @@ Public Class frmKihonJyohou
     ''' <param name="strErrMessage"></param>
     ''' <param name="objErrorObject"></param>
     ''' <remarks></remarks>
-    Private Sub subCheckPassword(ByRef bleReturn As Boolean, ByRef strErrMessage As String, ByVal objErrorObject As Object)
+    Private Sub subCheckPassword(ByRef bleReturn As Boolean, ByRef strErrMessage As String, ByRef objErrorObject As Object)
         Dim strEditValue As String
 
         '前後のスペースを削除

@@ -513,7 +513,7 @@ subSetControlsFromDbData_Error:
 
         Dim objTblMydata As New clsTblMydata()        '新しく追加されたMydataを登録
         objTblMydata.Key = CLng(gstrGridNumber)
-        objTblMydata.Hiduke = dgMydata.Item(0, dgMydata.CurrentRow.Index).Value
+        objTblMydata.Hiduke = dgMydata.Item(1, cnt - 1).Value
         objTblMydata.Taijyuu = 0
         objTblMydata.BMI = 0
         objTblMydata.Taisibou = 0

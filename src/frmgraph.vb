@@ -7,7 +7,7 @@ Imports ZedGraph
 Public Class frmgraph
     ' グラフウインドウ
     Private mclsTblMydata As clsTblMydata           ' 自分のデータ
-    Private mobjTblMydata As Collection
+    Private mobjTblMydata As New Collection
 
     Dim mstrFromDate As String
     Dim mstrToDate As String
@@ -46,7 +46,7 @@ Public Class frmgraph
         mclsTblMydata.Connection = gfundbCommGetDatabase()
 
         ' The three graph routines called at the end all iterate mobjTblMydata; after a failed
-        ' read it is not assigned here.
+        ' read it stays empty, and the graphs show no points.
         If mclsTblMydata.funGetDatasetFromTo(mstrFromDate, mstrToDate) = True Then
             mobjTblMydata = mclsTblMydata.objTblMydata
         Else
@@ -333,6 +333,7 @@ Public Class frmgraph
         Next
 
         myCurve = myPane.AddCurve("消費カロリー", PointList2, Color.Green, SymbolType.Circle)
+        myCurve.IsY2Axis = True
 
         '消費カロリー線の表示
         Dim PointList3 As New PointPairList
@@ -535,15 +536,21 @@ Public Class frmgraph
         e.Graphics.DrawString("▼折れ線グラフ１（体重・血圧・体脂肪率）", New Font("", 12), Brushes.Black, 15, 75)
 
         ' グラフ１を描く
-        e.Graphics.DrawImage(Me.zg1.GetImage, 15, 105, Me.zg1.GetImage.Width - 100, Me.zg1.GetImage.Height)
+        Using img As Image = Me.zg1.GetImage
+            e.Graphics.DrawImage(img, 15, 105, img.Width - 100, img.Height)
+        End Using
 
         e.Graphics.DrawString("▼折れ線グラフ２（摂取カロリー・消費カロリー）", New Font("", 12), Brushes.Black, 15, 425)
         ' グラフ２を描く
-        e.Graphics.DrawImage(Me.zg2.GetImage, 15, 450, Me.zg2.GetImage.Width - 100, Me.zg2.GetImage.Height)
+        Using img As Image = Me.zg2.GetImage
+            e.Graphics.DrawImage(img, 15, 450, img.Width - 100, img.Height)
+        End Using
 
         e.Graphics.DrawString("▼折れ線グラフ３（血糖値・ヘモグロビンA1c）", New Font("", 12), Brushes.Black, 15, 780)
         ' グラフ3を描く
-        e.Graphics.DrawImage(Me.zg3.GetImage, 15, 805, Me.zg3.GetImage.Width - 100, Me.zg3.GetImage.Height)
+        Using img As Image = Me.zg3.GetImage
+            e.Graphics.DrawImage(img, 15, 805, img.Width - 100, img.Height)
+        End Using
 
         e.Graphics.DrawString("(C)galvilio", New Font("", 10), Brushes.Black, 600, 1115)
 

@@ -1,4 +1,5 @@
-''' <summary>Rules of basObrolinCommon that the entry checks of J2, J7 and J14 rest on.</summary>
+''' <summary>Rules of basObrolinCommon that the entry checks of J2, J7 and J14 rest on, its string
+''' replacement and the field states of basCommSetControlsProperties.</summary>
 Public Class CommonRuleTests
 
     <Fact>
@@ -36,6 +37,28 @@ Public Class CommonRuleTests
         Assert.Equal(4, gfunlngLenMbcs("AあB"))
         Assert.Equal(12, gfunlngLenMbcs("メタボリック"))
         Assert.Equal(1, gfunlngLenMbcs("ｱ"))
+    End Sub
+
+    <Fact>
+    Public Sub ReplacementsReachEveryKeywordMeant()
+        Assert.Equal("a--b--c", gfunstrReplacementString("a<>b<>c", "<>", "--"))
+
+        Dim strRet As String = ""
+        Assert.True(gfunOplReplaceLastLeave("aaaa", "aa", "b", strRet))
+        Assert.Equal("baa", strRet)
+
+        Assert.True(gfunOplReplaceSection("a,b,c,d", ",", "<->", strRet))
+        Assert.Equal("a<->b<->c<->d", strRet)
+        Assert.True(gfunOplReplaceSection("[[a]] a [[a]]", "a", "b", strRet, "[[", "]]"))
+        Assert.Equal("[[b]] a [[b]]", strRet)
+    End Sub
+
+    <Fact>
+    Public Sub GridMadeInvalidIsEnabledWhenValidAgain()
+        Dim grid As Object = New DataGridView()
+        gsubSetControlInvalid(grid)
+        gsubSetControlValid(grid)
+        Assert.True(CType(grid, DataGridView).Enabled)
     End Sub
 
 End Class

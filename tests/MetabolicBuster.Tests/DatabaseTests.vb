@@ -20,6 +20,61 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub PeriodIsSavedByItsOwnUpdateAndANewRowIsInserted()
+        OpenNewDatabase()
+        StoreKihon("太郎", "pw")
+        Using dlg As New Dialogs()
+            Dim kihon As New clsTblKihonJyohou With {.Connection = gfundbCommGetDatabase(), .ID = 1, _
+                                                    .KikanFrom = "2026/01/01", .KikanTo = "2026/02/01", .MokuhyoWeight = 2.5}
+            Assert.True(kihon.funbleUpdateData2(clsCommTblDB.C_Sql_Update))
+            Dim newRow As New clsTblKihonJyohou With {.Connection = gfundbCommGetDatabase(), .ID = 2, .Namae = "花子", _
+                                                     .Seibetu = "女性", .Shintyou = "160", .Passwd = "", .Age = "30"}
+            Assert.True(newRow.ExecuteInsert())
+            Assert.Empty(dlg.Messages)
+        End Using
+        Assert.Equal({"1|太郎|男性|170|pw|40|2026/01/01|2026/02/01|2.5", "2|花子|女性|160||30|||"}, _
+                     Rows("SELECT * FROM t_metabolic1 ORDER BY ID"))
+    End Sub
+
+    <Fact>
+    Public Sub OneLogRowIsUpdatedOrDeletedAlone()
+        OpenNewDatabase()
+        StoreLog("2026/01/01", 70)
+        StoreLog("2026/01/02", 71)
+        Using dlg As New Dialogs()
+            Dim row As New clsTblMydata With {.Connection = gfundbCommGetDatabase(), .MyDataID = 1}
+            Assert.True(row.ExecuteSelect(True))
+            row.Taijyuu = 69.5
+            Assert.True(row.ExecuteUpdate())
+            Assert.Equal({"1|2026/01/01|69.5", "2|2026/01/02|71"}, Rows("SELECT MyDataID, Hiduke, Taijyuu FROM t_metabolic2"))
+            row.MyDataID = 2
+            Assert.True(row.funbleUpdateData(3))
+            Assert.Empty(dlg.Messages)
+        End Using
+        Assert.Equal({"1|2026/01/01|69.5"}, Rows("SELECT MyDataID, Hiduke, Taijyuu FROM t_metabolic2"))
+    End Sub
+
+    <Fact>
+    Public Sub CodeIsIssuedInTurnAndHandedBack()
+        OpenNewDatabase()
+        Rows("CREATE TABLE CodeSaiban (FieldName TEXT, FieldKbn INTEGER, FieldLength INTEGER, FieldCode TEXT, FieldCodeSeq INTEGER)")
+        Dim saiban As New clsTblS_CodeSaiban With {.Connection = gfundbCommGetDatabase(), .FieldName = "MyDataID", .FieldKbn = 1, .FieldCode = "5", .FieldCodeSeq = 5}
+        Assert.True(saiban.ExecuteInsert())
+        Assert.True(saiban.ExecuteCodeSaiban())
+        Assert.True(saiban.ExecuteCodeSaiban())
+        Assert.Equal("7", saiban.FieldCode)
+        Assert.True(saiban.ExecuteCodeSaibanCancel())
+        Assert.Equal({"MyDataID|1|0|6|6"}, Rows("SELECT * FROM CodeSaiban"))
+
+        saiban.FieldKbn = 0 : saiban.FieldLength = 5 : saiban.FieldCode = "00041"
+        Assert.True(saiban.ExecuteUpdate())
+        Assert.True(saiban.ExecuteCodeSaiban())
+        Assert.Equal("00042", saiban.FieldCode)
+        Assert.True(saiban.ExecuteCodeSaibanCancel())
+        Assert.Equal({"MyDataID|0|5|00041|6"}, Rows("SELECT * FROM CodeSaiban"))
+    End Sub
+
+    <Fact>
     Public Sub LogRowsAreReplacedAndReadBackInDateOrder()
         OpenNewDatabase()
         StoreLog("2025/12/31", 80)

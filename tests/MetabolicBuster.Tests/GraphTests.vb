@@ -34,19 +34,35 @@ Public Class GraphTests
         StoreLog("2026/02/01", 72, "最終日")
         StoreLog("2026/02/02", 71, "翌日")
         Using dlg As New Dialogs(), frm As frmMain = OpenMain(#1/1/2026#, #2/1/2026#)
-            Dim weights As Double() = Nothing, labels As String() = Nothing, strDiary As String = Nothing
+            Dim weights As Double() = Nothing, labels As String() = Nothing, strDiary As String = Nothing, bleBurnRight As Boolean
             dlg.OnForm = Sub(f)
                              Dim graph As frmgraph = CType(f, frmgraph)
                              Dim curve As ZedGraph.CurveItem = graph.zg1.GraphPane.CurveList("体重")
                              weights = Enumerable.Range(0, curve.Points.Count).Select(Function(i) curve.Points(i).Y).ToArray()
                              labels = graph.zg1.GraphPane.XAxis.Scale.TextLabels
                              strDiary = graph.txtComment.Text
+                             bleBurnRight = graph.zg2.GraphPane.CurveList("消費カロリー").IsY2Axis
                              f.Close()
                          End Sub
             frm.btnHyopreview.PerformClick()
             Assert.Equal({74.0, 73.0, 72.0}, weights)
             Assert.Equal({"01/01", "15", "02/01"}, labels)
             Assert.Equal({"初日", "最終日", ""}, strDiary.Split(ControlChars.Lf).Select(Function(l) l.TrimEnd(ControlChars.Cr)))
+            Assert.True(bleBurnRight)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FailedReadIsToldAndTheGraphsStayEmpty()
+        OpenNewDatabase()
+        StoreKihon("太郎", "")
+        StoreLog("2026/01/02", 74)
+        Rows("ALTER TABLE t_metabolic2 RENAME TO t_metabolic2_old")
+        Using dlg As New Dialogs(), graph As New frmgraph()
+            graph.subSetInterface("2026/01/01", "2026/02/01", 0)
+            graph.Show()
+            Assert.Equal(0, graph.zg1.GraphPane.CurveList("体重").Points.Count)
+            Assert.Contains(dlg.Messages, Function(m) m.StartsWith("データ読み込み中にエラーが発生しました。"))
         End Using
     End Sub
 
