@@ -8,7 +8,7 @@ Partial Public Class frmDalneria
             txtIdou01.TextChanged, txtIdou02.TextChanged, txtIdou03.TextChanged, txtIdou04.TextChanged, txtIdou05.TextChanged, txtIdou06.TextChanged, _
             txtIdou07.TextChanged, txtIdou08.TextChanged, txtIdou09.TextChanged, txtIdou10.TextChanged, txtIdou11.TextChanged, txtIdou12.TextChanged, _
             txtIdou13.TextChanged, txtIdou14.TextChanged, txtIdou15.TextChanged, txtIdou16.TextChanged, txtIdou17.TextChanged, txtIdou18.TextChanged
-        Dim Idou(17) As TextBox, n As Integer, i As Integer
+        Dim Idou(17) As TextBox, n As Integer
 
         Idou(0) = txtIdou01
         Idou(1) = txtIdou02
@@ -29,7 +29,6 @@ Partial Public Class frmDalneria
         Idou(16) = txtIdou17
         Idou(17) = txtIdou18
 
-        i = 0
         ' An empty sender skips validation. This is also the path taken when a failed check below
         ' clears the box and raises TextChanged again.
         If sender.text <> "" Then
@@ -68,7 +67,7 @@ Partial Public Class frmDalneria
                     ' Mid is 1-based, so this takes the last two characters of the name:
                     ' "txtIdou07" gives "07", which becomes index 6. The order of the Idou array
                     ' does not matter here, but renaming a box does.
-                    index = CDbl(Mid(Idou(n).Name, Idou(n).Name.Length - 1)) - 1
+                    index = Mid(Idou(n).Name, Idou(n).Name.Length - 1) - 1
                     ' CInt rounds weight and minutes to whole numbers, half to even, so 60.5
                     ' becomes 60. Values beyond Integer range raise OverflowException, and this
                     ' handler has no error trap. Example: weight 60, 30 minutes and factor 0.96
@@ -89,7 +88,7 @@ Partial Public Class frmDalneria
             txtSports07.TextChanged, txtSports08.TextChanged, txtSports09.TextChanged, txtSports10.TextChanged, txtSports11.TextChanged, txtSports15.TextChanged, _
             txtSports16.TextChanged
 
-        Dim Sports(16) As TextBox, n As Integer, i As Integer
+        Dim Sports(16) As TextBox, n As Integer
 
         Sports(0) = txtSports01
         Sports(1) = txtSports02
@@ -109,7 +108,6 @@ Partial Public Class frmDalneria
         Sports(15) = txtSports16
         Sports(16) = txtSports17
 
-        i = 0
         If sender.text <> "" Then
             If txtWeight.Text = "" Then
                 MsgBox("本日の体重を入力して下さい。", MsgBoxStyle.Exclamation, "ナビ君")
@@ -141,7 +139,7 @@ Partial Public Class frmDalneria
 
                     Dim index As Integer
                     ' Same suffix rule as the Idou loop: "txtSports12" gives index 11.
-                    index = CDbl(Mid(Sports(n).Name, Sports(n).Name.Length - 1)) - 1
+                    index = Mid(Sports(n).Name, Sports(n).Name.Length - 1) - 1
                     m_dblSportsTotal = m_dblSportsTotal + CLng(CInt(txtWeight.Text) * m_dblSports(index) * CInt(Sports(n).Text) * funGetHoseikeisu())
                 End If
             Next
@@ -162,55 +160,55 @@ Partial Public Class frmDalneria
     ''' Correction factor by sex and age, multiplied into every Idou and Sports item.
     ''' </summary>
     Private Function funGetHoseikeisu() As Single
-        Dim strAge As Double
+        Dim dblAge As Double
 
         ' Only the exact string 男性 picks this table. Any other value, including empty, uses the
         ' second one.
         If gstrSex = "男性" Then
-            strAge = Val(gstrAge)
+            dblAge = Val(gstrAge)
             ' The age is compared as a number: "35" returns 0.96 here, "5" 1.06 and "100" 0.89.
-            If strAge <= CStr(18) Then
+            If dblAge <= 18 Then
                 Return 1.06
-            ElseIf strAge = CStr(19) Then
+            ElseIf dblAge = 19 Then
                 Return 1.04
-            ElseIf strAge >= CStr(20) AndAlso _
-                    strAge <= CStr(29) Then
+            ElseIf dblAge >= 20 AndAlso _
+                    dblAge <= 29 Then
                 Return 1
-            ElseIf strAge >= CStr(30) AndAlso _
-                    strAge <= CStr(39) Then
+            ElseIf dblAge >= 30 AndAlso _
+                    dblAge <= 39 Then
                 Return 0.96
-            ElseIf strAge >= CStr(40) AndAlso _
-                    strAge <= CStr(49) Then
+            ElseIf dblAge >= 40 AndAlso _
+                    dblAge <= 49 Then
                 Return 0.94
-            ElseIf strAge >= CStr(50) AndAlso _
-                    strAge <= CStr(59) Then
+            ElseIf dblAge >= 50 AndAlso _
+                    dblAge <= 59 Then
                 Return 0.93
-            ElseIf strAge >= CStr(60) AndAlso _
-                    strAge <= CStr(69) Then
+            ElseIf dblAge >= 60 AndAlso _
+                    dblAge <= 69 Then
                 Return 0.91
             Else
                 Return 0.89
             End If
         Else
-            strAge = Val(gstrAge)
-            If strAge <= CStr(18) Then
+            dblAge = Val(gstrAge)
+            If dblAge <= 18 Then
                 Return 0.95
-            ElseIf strAge = CStr(19) Then
+            ElseIf dblAge = 19 Then
                 Return 0.93
-            ElseIf strAge >= CStr(20) AndAlso _
-                    strAge <= CStr(29) Then
+            ElseIf dblAge >= 20 AndAlso _
+                    dblAge <= 29 Then
                 Return 0.93
-            ElseIf strAge >= CStr(30) AndAlso _
-                    strAge <= CStr(39) Then
+            ElseIf dblAge >= 30 AndAlso _
+                    dblAge <= 39 Then
                 Return 0.87
-            ElseIf strAge >= CStr(40) AndAlso _
-                    strAge <= CStr(49) Then
+            ElseIf dblAge >= 40 AndAlso _
+                    dblAge <= 49 Then
                 Return 0.85
-            ElseIf strAge >= CStr(50) AndAlso _
-                    strAge <= CStr(59) Then
+            ElseIf dblAge >= 50 AndAlso _
+                    dblAge <= 59 Then
                 Return 0.86
-            ElseIf strAge >= CStr(60) AndAlso _
-                    strAge <= CStr(69) Then
+            ElseIf dblAge >= 60 AndAlso _
+                    dblAge <= 69 Then
                 Return 0.86
             Else
                 Return 0.85
@@ -228,7 +226,6 @@ Partial Public Class frmDalneria
         Dim Idou(17) As TextBox
         Dim Sports(16) As TextBox
         Dim n As Integer
-        Dim i As Integer
 
         Kaji(0) = txtKaji01
         Kaji(1) = txtKaji02
@@ -293,7 +290,6 @@ Partial Public Class frmDalneria
         Sports(15) = txtSports16
         Sports(16) = txtSports17
 
-        i = 0
         m_dblKajiTotal = 0
         m_dblIdouTotal = 0
         m_dblSportsTotal = 0
@@ -318,8 +314,8 @@ Partial Public Class frmDalneria
     End Sub
 
     Private Sub btnKekka_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKekka.Click
-        Dim lngSyohi As Long
-        Dim lngSestu As Long
+        Dim lngSesyuCal As Long
+        Dim lngSyouhiCal As Long
 
         ' A failed CLng on either box lands in the trap below, which reports through
         ' gsubADOErrMessage and leaves txtKekka unchanged.
@@ -336,18 +332,16 @@ Partial Public Class frmDalneria
             Exit Sub
         End If
 
-        ' lngSyohi is read from txtSesyuCal, the box the intake message above refers to, and
-        ' lngSestu from txtSyouhiCal. The two result messages depend on this pairing. CLng rounds
-        ' away any fraction.
-        lngSyohi = CLng(txtSesyuCal.Text)
-        lngSestu = CLng(txtSyouhiCal.Text)
+        ' CLng rounds away any fraction.
+        lngSesyuCal = CLng(txtSesyuCal.Text)
+        lngSyouhiCal = CLng(txtSyouhiCal.Text)
 
 
         ' When both values are equal, neither branch runs and txtKekka keeps its previous text.
-        If lngSyohi > lngSestu Then
-            txtKekka.Text = "あと" & lngSyohi - lngSestu & "cal 消費が目安です。"
-        ElseIf lngSyohi < lngSestu Then
-            txtKekka.Text = "今日は" & lngSestu - lngSyohi & "cal 消費できました。 目標数値は達成できましたか。"
+        If lngSesyuCal > lngSyouhiCal Then
+            txtKekka.Text = "あと" & lngSesyuCal - lngSyouhiCal & "cal 消費が目安です。"
+        ElseIf lngSesyuCal < lngSyouhiCal Then
+            txtKekka.Text = "今日は" & lngSyouhiCal - lngSesyuCal & "cal 消費できました。 目標数値は達成できましたか。"
         End If
 
 Write_Exit:

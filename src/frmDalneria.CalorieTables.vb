@@ -21,7 +21,7 @@ Partial Public Class frmDalneria
 
     '**** 穀類(1食分)食品平均18品目 ****
     '穀類(ごはん系)
-    Public m_intgohan1Name() As String = { _
+    Public m_strGohan1Name() As String = { _
                                           "子供用茶碗", _
                                           "女性用茶碗", _
                                           "男性用茶碗", _
@@ -94,7 +94,7 @@ Partial Public Class frmDalneria
                                          "ミニ冷し中華", _
                                          "小割そば"}
     ''' <summary>
-    ''' Parallel to m_intgohan1Name, with 71 entries each at indices 0 to 70. The zeros sit only at
+    ''' Parallel to m_strGohan1Name, with 71 entries each at indices 0 to 70. The zeros sit only at
     ''' 33, 45 and 57, which are the ▼ heading rows. Names repeat across sections with different
     ''' values, so entries must be found by index, not by name. のり弁当 is 590 at index 52 and 765 at
     ''' index 58, ハンバーグ弁当 is 740 at 50 and 850 at 60, and 幕の内弁当 is 770 at 46 and 640 at 64. A row
@@ -176,7 +176,7 @@ Partial Public Class frmDalneria
                                           340 _
                                         }
     '穀類(ごはん系)
-    Public m_intgohan2Name() As String = { _
+    Public m_strGohan2Name() As String = { _
                                             "オムライス", _
                                             "五目チャーハン", _
                                             "エビチャーハン", _
@@ -204,7 +204,7 @@ Partial Public Class frmDalneria
                                             "親子丼", _
                                             "ビビンバ"}
     ''' <summary>
-    ''' Parallel to m_intgohan2Name, with 26 entries each, no heading rows and no zeros. Index 13
+    ''' Parallel to m_strGohan2Name, with 26 entries each, no heading rows and no zeros. Index 13
     ''' starts with ↑ rather than ▼. It points at the row above and carries 20 of its own, so it is
     ''' not a heading, and treating every marked row as a zero heading would lose those 20. カツカレー at
     ''' index 12 is 980, so the two rows together sum to 1000.

@@ -27,7 +27,7 @@ Partial Public Class frmDalneria
         '------------------------------------------------------------
         '   主食（白）
         '------------------------------------------------------------
-        For i As Integer = 0 To m_intgohan1Name.Length - 1
+        For i As Integer = 0 To m_strGohan1Name.Length - 1
             ' The grid grows by one row per name, so row i always holds entry i. With three names
             ' the grid ends with three rows, indices 0 to 2. An empty names array leaves the grid
             ' as designed.
@@ -38,7 +38,7 @@ Partial Public Class frmDalneria
             dgGohan1(0, dgGohan1.RowCount - 1).Value = m_intgohan1(i)
             ' A name containing "▼" marks a row whose input columns 1 and 3 are locked and which
             ' is drawn in Aquamarine. Its value and name are still filled in.
-            If m_intgohan1Name(i).ToString.IndexOf("▼") >= 0 Then
+            If m_strGohan1Name(i).IndexOf("▼") >= 0 Then
                 dgGohan1(1, dgGohan1.RowCount - 1).ReadOnly = True
                 dgGohan1(3, dgGohan1.RowCount - 1).ReadOnly = True
                 dgGohan1.Rows(dgGohan1.RowCount - 1).DefaultCellStyle.BackColor = Color.Aquamarine
@@ -46,22 +46,22 @@ Partial Public Class frmDalneria
                 ' when clicked.
                 dgGohan1.Rows(dgGohan1.RowCount - 1).DefaultCellStyle.SelectionBackColor = Color.Aquamarine
             End If
-            dgGohan1(2, dgGohan1.RowCount - 1).Value = m_intgohan1Name(i)
+            dgGohan1(2, dgGohan1.RowCount - 1).Value = m_strGohan1Name(i)
         Next
 
         '------------------------------------------------------------
         '   主食（黒）
         '------------------------------------------------------------
-        For i As Integer = 0 To m_intgohan2Name.Length - 1
+        For i As Integer = 0 To m_strGohan2Name.Length - 1
             dgGohan2.RowCount = i + 1
             dgGohan2(0, dgGohan2.RowCount - 1).Value = m_intgohan2(i)
-            If m_intgohan2Name(i).ToString.IndexOf("▼") >= 0 Then
+            If m_strGohan2Name(i).IndexOf("▼") >= 0 Then
                 dgGohan2(1, dgGohan2.RowCount - 1).ReadOnly = True
                 dgGohan2(3, dgGohan2.RowCount - 1).ReadOnly = True
                 dgGohan2.Rows(dgGohan2.RowCount - 1).DefaultCellStyle.BackColor = Color.Aquamarine
                 dgGohan2.Rows(dgGohan2.RowCount - 1).DefaultCellStyle.SelectionBackColor = Color.Aquamarine
             End If
-            dgGohan2(2, dgGohan2.RowCount - 1).Value = m_intgohan2Name(i)
+            dgGohan2(2, dgGohan2.RowCount - 1).Value = m_strGohan2Name(i)
         Next
 
         '==============================================================================
@@ -70,7 +70,7 @@ Partial Public Class frmDalneria
         For i As Integer = 0 To m_strSusi1.Length - 1
             dgSusi1.RowCount = i + 1
             dgSusi1(0, dgSusi1.RowCount - 1).Value = m_intSusi1(i)
-            If m_strSusi1(i).ToString.IndexOf("▼") >= 0 Then
+            If m_strSusi1(i).IndexOf("▼") >= 0 Then
                 dgSusi1(1, dgSusi1.RowCount - 1).ReadOnly = True
                 dgSusi1(3, dgSusi1.RowCount - 1).ReadOnly = True
                 dgSusi1.Rows(dgSusi1.RowCount - 1).DefaultCellStyle.BackColor = Color.Aquamarine
@@ -85,7 +85,7 @@ Partial Public Class frmDalneria
         For i As Integer = 0 To m_strSusi2.Length - 1
             dgSusi2.RowCount = i + 1
             dgSusi2(0, dgSusi2.RowCount - 1).Value = m_intSusi2(i)
-            If m_strSusi2(i).ToString.IndexOf("▼") >= 0 Then
+            If m_strSusi2(i).IndexOf("▼") >= 0 Then
                 dgSusi2(1, dgSusi2.RowCount - 1).ReadOnly = True
                 dgSusi2(3, dgSusi2.RowCount - 1).ReadOnly = True
                 dgSusi2.Rows(dgSusi2.RowCount - 1).DefaultCellStyle.BackColor = Color.Aquamarine
@@ -100,7 +100,7 @@ Partial Public Class frmDalneria
         For i As Integer = 0 To m_strOkazuName.Length - 1
             dgOkazu.RowCount = i + 1
             dgOkazu(0, dgOkazu.RowCount - 1).Value = m_intOkazu(i)
-            If m_strOkazuName(i).ToString.IndexOf("▼") >= 0 Then
+            If m_strOkazuName(i).IndexOf("▼") >= 0 Then
                 dgOkazu(1, dgOkazu.RowCount - 1).ReadOnly = True
                 dgOkazu(3, dgOkazu.RowCount - 1).ReadOnly = True
                 dgOkazu.Rows(dgOkazu.RowCount - 1).DefaultCellStyle.BackColor = Color.Aquamarine
@@ -114,7 +114,7 @@ Partial Public Class frmDalneria
         For i As Integer = 0 To m_strMen.Length - 1
             dgMen.RowCount = i + 1
             dgMen(0, dgMen.RowCount - 1).Value = m_intMen(i)
-            If m_strMen(i).ToString.IndexOf("▼") >= 0 Then
+            If m_strMen(i).IndexOf("▼") >= 0 Then
                 dgMen(1, dgMen.RowCount - 1).ReadOnly = True
                 dgMen(3, dgMen.RowCount - 1).ReadOnly = True
                 dgMen.Rows(dgMen.RowCount - 1).DefaultCellStyle.BackColor = Color.Aquamarine
@@ -128,7 +128,7 @@ Partial Public Class frmDalneria
         For i As Integer = 0 To m_strPan.Length - 1
             dgPan.RowCount = i + 1
             dgPan(0, dgPan.RowCount - 1).Value = m_intPan(i)
-            If m_strPan(i).ToString.IndexOf("▼") >= 0 Then
+            If m_strPan(i).IndexOf("▼") >= 0 Then
                 dgPan(1, dgPan.RowCount - 1).ReadOnly = True
                 dgPan(3, dgPan.RowCount - 1).ReadOnly = True
                 dgPan.Rows(dgPan.RowCount - 1).DefaultCellStyle.BackColor = Color.Aquamarine
@@ -142,7 +142,7 @@ Partial Public Class frmDalneria
         For i As Integer = 0 To m_strKudamono.Length - 1
             dgKudamono.RowCount = i + 1
             dgKudamono(0, dgKudamono.RowCount - 1).Value = m_intKudamono(i)
-            If m_strKudamono(i).ToString.IndexOf("▼") >= 0 Then
+            If m_strKudamono(i).IndexOf("▼") >= 0 Then
                 dgKudamono(1, dgKudamono.RowCount - 1).ReadOnly = True
                 dgKudamono(3, dgKudamono.RowCount - 1).ReadOnly = True
                 dgKudamono.Rows(dgKudamono.RowCount - 1).DefaultCellStyle.BackColor = Color.Aquamarine
@@ -156,7 +156,7 @@ Partial Public Class frmDalneria
         For i As Integer = 0 To m_strNomimono.Length - 1
             dgNomimono.RowCount = i + 1
             dgNomimono(0, dgNomimono.RowCount - 1).Value = m_intNomimono(i)
-            If m_strNomimono(i).ToString.IndexOf("▼") >= 0 Then
+            If m_strNomimono(i).IndexOf("▼") >= 0 Then
                 dgNomimono(1, dgNomimono.RowCount - 1).ReadOnly = True
                 dgNomimono(3, dgNomimono.RowCount - 1).ReadOnly = True
                 dgNomimono.Rows(dgNomimono.RowCount - 1).DefaultCellStyle.BackColor = Color.Aquamarine
