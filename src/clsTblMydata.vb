@@ -573,7 +573,7 @@ Err_Renamed:
 		Select Case intTableUpdateMode
 			' Mode 2 replaces the whole table with the collection. Every row is deleted first,
 			' then each item is inserted in collection order.
-			Case 2
+			Case C_Sql_Update
 				
 				'コレクション内のライン履歴更新
 				If Not ExecuteDeleteAll() Then
@@ -611,7 +611,7 @@ Err_Renamed:
 
 				End If
 
-			Case 3
+			Case C_Sql_Delete
 				
 				If Not ExecuteDelete() Then
 					blnResult = False

@@ -68,9 +68,8 @@ Public Class frmMain
         '戻  Boolean   :成功(True),失敗(False)
         '------------------------------------------------------------
         Try
-            Dim p As Process
             ' Process.Start with a URL opens it through the shell's default browser.
-            p = Process.Start(strTarget)
+            Process.Start(strTarget)
             Return True
         Catch e1 As System.ComponentModel.Win32Exception When e1.ErrorCode = -2147467259
             MessageBox.Show(e1.Message)
@@ -495,9 +494,6 @@ subSetControlsFromDbData_Error:
         '------------------------------------------------------------
         On Error GoTo btnShinki_Error
 
-        Dim colDate As CalendarColumn
-
-        colDate = New CalendarColumn()
         Dim cnt As Integer
         ' The new row exists only in memory until Save is pressed.
         dgMydata.Rows.Add()                     '新規入力
@@ -605,7 +601,7 @@ btnDelete_Error:
         mclsTblMydata.objTblMydata = mobjTblMydata
         strMsg = "データを更新しました。"
 
-        bleRet = mclsTblMydata.funbleUpdateData(2)              '既存データ更新
+        bleRet = mclsTblMydata.funbleUpdateData(gTableUpdate)              '既存データ更新
         If bleRet Then
             ' After the update the data is reloaded from the database and the grid is redrawn, so
             ' the collection and the keys match what was stored.
@@ -644,7 +640,7 @@ btnSave_Error:
 
         Dim i As Integer
         Dim j As Integer
-        Dim lngDays As Long
+        Dim lngValue As Long
         Dim sngValue As Single
 
         j = dgMydata.RowCount
@@ -694,7 +690,7 @@ btnSave_Error:
                     End If
 
                     '血圧(上)
-                    If Long.TryParse(dgMydata.Rows(i).Cells(5).Value, lngDays) Then
+                    If Long.TryParse(dgMydata.Rows(i).Cells(5).Value, lngValue) Then
                         objTblMydata.Ketuatu_ue = dgMydata.Rows(i).Cells(5).Value
                     Else
                         objTblMydata.Ketuatu_ue = 0
@@ -707,7 +703,7 @@ btnSave_Error:
                     End If
 
                     '血圧(下)
-                    If Long.TryParse(dgMydata.Rows(i).Cells(6).Value, lngDays) Then
+                    If Long.TryParse(dgMydata.Rows(i).Cells(6).Value, lngValue) Then
                         objTblMydata.Ketuatu_sita = dgMydata.Rows(i).Cells(6).Value
                     Else
                         objTblMydata.Ketuatu_sita = 0
@@ -720,7 +716,7 @@ btnSave_Error:
                     End If
 
                     '血糖値
-                    If Long.TryParse(dgMydata.Rows(i).Cells(7).Value, lngDays) Then
+                    If Long.TryParse(dgMydata.Rows(i).Cells(7).Value, lngValue) Then
                         objTblMydata.Kettouti = dgMydata.Rows(i).Cells(7).Value
                     Else
                         objTblMydata.Kettouti = 0
@@ -746,7 +742,7 @@ btnSave_Error:
                     End If
 
                     '摂取カロリー
-                    If Long.TryParse(dgMydata.Rows(i).Cells(9).Value, lngDays) Then
+                    If Long.TryParse(dgMydata.Rows(i).Cells(9).Value, lngValue) Then
                         objTblMydata.Sessyu_cal = dgMydata.Rows(i).Cells(9).Value
                     Else
                         objTblMydata.Sessyu_cal = 0
@@ -759,7 +755,7 @@ btnSave_Error:
                     End If
 
                     '消費カロリー
-                    If Long.TryParse(dgMydata.Rows(i).Cells(10).Value, lngDays) Then
+                    If Long.TryParse(dgMydata.Rows(i).Cells(10).Value, lngValue) Then
                         objTblMydata.Syouhi_cal = dgMydata.Rows(i).Cells(10).Value
                     Else
                         objTblMydata.Syouhi_cal = 0
