@@ -219,7 +219,7 @@ Public Function gfunOplChgSingle(ByVal strCheck As String, ByRef retSng As Singl
     End If
 
     'エラー処理有効
-    On Error GoTo errOplchgSingle
+    On Error GoTo errOplChgSingle
 
     ' Unlike the Integer and Long checks, a decimal point is accepted here.
     sngWork = CSng(strCheck)                            'single型に変換
@@ -234,13 +234,13 @@ Public Function gfunOplChgSingle(ByVal strCheck As String, ByRef retSng As Singl
     retSng = sngWork                                    '変換した数値を出力変数に代入
 
 
-retVplChgSingle:
+retOplChgSingle:
 
     Exit Function
 
-errOplchgSingle:
+errOplChgSingle:
     gfunOplChgSingle = RETURN_NUM.RET_NUM_ERR
-    Resume retVplChgSingle
+    Resume retOplChgSingle
 
 End Function
 
@@ -278,14 +278,14 @@ Public Function gfunOplChgDouble(ByVal strCheck As String, Optional ByRef retDbl
     retDbl = dblWork
 
 
-retOplChgDobule:
+retOplChgDouble:
 
     Exit Function
 
 errOplChgDouble:
 
     gfunOplChgDouble = RETURN_NUM.RET_NUM_ERR
-    Resume retOplChgDobule
+    Resume retOplChgDouble
 
 
 End Function

@@ -293,7 +293,7 @@ Public Class clsTblKihonJyohou
 		
 		funbleUpdateData = True
 		
-		On Error GoTo L2
+		On Error GoTo errRtn
 		
 		'１．共通の処理内容を作成する
 		strTitle = "ﾃｰﾌﾞﾙ更新処理(clsTblKihonJyohou::funbleUpdateData)"
@@ -325,22 +325,22 @@ Public Class clsTblKihonJyohou
 					objTblKihonJyohou.ID = mvarID
 					
 					'５．行明細の処理
-					Dim objTblKihonJyoho As clsTblKihonJyohou
-					For Each objTblKihonJyoho In mobjTblKihonJyohou
+					Dim item As clsTblKihonJyohou
+					For Each item In mobjTblKihonJyohou
 						
 						'５．１ キー値をセットする
 						objTblKihonJyohou.ID = mvarID
 						'５．２ 内容をコピーする
-						objTblKihonJyohou.Namae = objTblKihonJyoho.Namae
-						objTblKihonJyohou.Seibetu = objTblKihonJyoho.Seibetu
-						objTblKihonJyohou.Shintyou = objTblKihonJyoho.Shintyou
-						objTblKihonJyohou.Passwd = objTblKihonJyoho.Passwd
-						objTblKihonJyohou.Age = objTblKihonJyoho.Age
+						objTblKihonJyohou.Namae = item.Namae
+						objTblKihonJyohou.Seibetu = item.Seibetu
+						objTblKihonJyohou.Shintyou = item.Shintyou
+						objTblKihonJyohou.Passwd = item.Passwd
+						objTblKihonJyohou.Age = item.Age
 						
 						'５．３ 更新処理
 						If objTblKihonJyohou.ExecuteUpdate = False Then
 							funbleUpdateData = False
-							GoTo L1
+							GoTo exitRtn
 						End If
 					Next 
 				End If
@@ -368,17 +368,17 @@ Public Class clsTblKihonJyohou
 				Exit Function
 		End Select 
 		
-L1: 
+exitRtn: 
 		On Error GoTo 0
 		
 		'正常終了時の処理
 		Exit Function
 		
-L2: 
+errRtn: 
 		'異常終了時の処理（[MsgBox]を表示する）
 		mvarDatabase.DBErrMessage(strTitle, strError)
 		funbleUpdateData = False
-		GoTo L1
+		GoTo exitRtn
 	End Function
 	
 	
@@ -398,7 +398,7 @@ L2:
 		
 		funbleUpdateData2 = True
 		
-		On Error GoTo L2
+		On Error GoTo errRtn
 		
 		'１．共通の処理内容を作成する
 		strTitle = "ﾃｰﾌﾞﾙ更新処理(clsTblKihonJyohou::funbleUpdateData2)"
@@ -430,19 +430,19 @@ L2:
 					objTblKihonJyohou.ID = mvarID
 					
 					'５．行明細の処理
-					Dim objTblKihonJyoho As clsTblKihonJyohou
-					For Each objTblKihonJyoho In mobjTblKihonJyohou
+					Dim item As clsTblKihonJyohou
+					For Each item In mobjTblKihonJyohou
 						
 						'５．１ キー値をセットする
 						objTblKihonJyohou.ID = mvarID
 						'５．２ 内容をコピーする
-						objTblKihonJyohou.KikanFrom = objTblKihonJyoho.KikanFrom
-						objTblKihonJyohou.KikanTo = objTblKihonJyoho.KikanTo
-						objTblKihonJyohou.MokuhyoWeight = objTblKihonJyoho.MokuhyoWeight
+						objTblKihonJyohou.KikanFrom = item.KikanFrom
+						objTblKihonJyohou.KikanTo = item.KikanTo
+						objTblKihonJyohou.MokuhyoWeight = item.MokuhyoWeight
 						'５．３ 更新処理
 						If objTblKihonJyohou.ExecuteUpdate2 = False Then
 							funbleUpdateData2 = False
-							GoTo L1
+							GoTo exitRtn
 						End If
 					Next 
 				End If
@@ -470,16 +470,16 @@ L2:
 				Exit Function
 		End Select 
 		
-L1: 
+exitRtn: 
 		On Error GoTo 0
 		
 		'正常終了時の処理
 		Exit Function
 		
-L2: 
+errRtn: 
 		'異常終了時の処理（[MsgBox]を表示する）
 		mvarDatabase.DBErrMessage(strTitle, strError)
 		funbleUpdateData2 = False
-		GoTo L1
+		GoTo exitRtn
 	End Function
 End Class

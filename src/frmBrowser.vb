@@ -7,17 +7,17 @@ Public Class frmBrowser
         Me.Close()
     End Sub
     Public Overloads Sub Show(ByVal strUrl As String)
-        On Error GoTo L1
+        On Error GoTo errRtn
 
         ' New Uri throws on a relative or malformed string; the handler then shows a message and
         ' the form stays hidden.
         WebBrowser1.Navigate(New Uri(strUrl))
         Me.Show()
-L0:
+exitRtn:
         On Error GoTo 0
         Exit Sub
-L1:
+errRtn:
         gsubADOErrMessage("メタボリックバスター", "")
-        Resume L0
+        Resume exitRtn
     End Sub
 End Class

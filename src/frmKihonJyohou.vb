@@ -75,7 +75,7 @@ Public Class frmKihonJyohou
 
 #Region "イベント"
     Private Sub OK_Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        Dim lngRisou As Single
+        Dim sngRisou As Single
 
         If funCheckControls() = True Then
             Me.mbleFlg = True
@@ -87,8 +87,8 @@ Public Class frmKihonJyohou
                 gstrShintyou = mclsTblKihonJyohou.Shintyou
                 gstrPasswd = mclsTblKihonJyohou.Passwd
                 gstrAge = mclsTblKihonJyohou.Age
-                lngRisou = CSng(CDbl(mclsTblKihonJyohou.Shintyou) / 100 * (CDbl(mclsTblKihonJyohou.Shintyou) / 100) * 22)
-                gstrRisou = lngRisou.ToString("#,##0.00")
+                sngRisou = CDbl(mclsTblKihonJyohou.Shintyou) / 100 * (CDbl(mclsTblKihonJyohou.Shintyou) / 100) * 22
+                gstrRisou = sngRisou.ToString("#,##0.00")
 
                 If gstrMode = 0 Then
                     'メイン画面表示

@@ -12,7 +12,7 @@ Public Class frmgraph
     Dim mstrFromDate As String
     Dim mstrToDate As String
     '1日の消費カロリーの目安
-    Dim m_sngWeight As Single = 0
+    Dim m_sngMeyasu As Single = 0
     Dim mintReturnCode As Short                                 ' 戻り値
 
     ''' <summary>
@@ -28,7 +28,7 @@ Public Class frmgraph
         '平均一日消費カロリー＞0の場合
         If sngWeight <> 0 And lngDay > 0 Then
             '標準消費カロリーの平均算出
-            m_sngWeight = FormatNumber(sngWeight * 7200 / lngDay, 0)
+            m_sngMeyasu = FormatNumber(sngWeight * 7200 / lngDay, 0)
         End If
     End Sub
 
@@ -341,7 +341,7 @@ Public Class frmgraph
         ' The loop runs from 0 to Count inclusive, so it adds Count + 1 points, all with the same
         ' value. This draws a flat line at the daily target; 30 records give 31 points.
         For i = 0 To mydateList.Count
-            PointList3.Add(m_sngWeight, m_sngWeight) 'Y2軸データ
+            PointList3.Add(m_sngMeyasu, m_sngMeyasu) 'Y2軸データ
         Next
         myCurve = myPane.AddCurve("1日の消費カロリーの目安", PointList3, Color.Purple, SymbolType.None)
         ' The target line is tied to the green right-hand scale.
