@@ -222,10 +222,9 @@ Module basCommSetControlsProperties
         ' Only an enabled combo is opened.
         If cmbCtl.Enabled = True Then
 
-            Dim lngPos As Object
             ' A nonzero wParam (&HFFFFS is -1 as a Short) shows the list. This message does not
             ' use lParam, and the return value is discarded.
-            lngPos = SendMessage(cmbCtl.Handle.ToInt32, CB_SHOWDROPDOWN, &HFFFFS, CStr(0))
+            SendMessage(cmbCtl.Handle.ToInt32, CB_SHOWDROPDOWN, &HFFFFS, CStr(0))
         End If
 
     End Sub

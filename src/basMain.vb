@@ -115,12 +115,10 @@ Module basMain
 
         Dim i_Result As Integer
 
-        Dim str_Tmp As String
-        Dim str_Info_Err As String
+        Dim str_DBType As String
         Dim str_File As String
         Dim str_Section As String
         Dim str_KeyName As String
-        Dim str_Default As String
 
         Dim shrDBType As Short
 
@@ -201,7 +199,6 @@ Module basMain
         '-------------------------------------------------------------------------------
         str_Section = "Machine Control"
         str_KeyName = "MachineName"
-        str_Default = ""
 
         ' Func 
         gstrMachineName = ini.GetIniString(str_Section, str_KeyName, vbNullString)
@@ -211,21 +208,19 @@ Module basMain
         '-------------------------------------------------------------------------------
         str_Section = "DataBase Type Control"
         str_KeyName = "DataBaseType"
-        str_Default = ""
-        str_Tmp = Space(256)
 
         ' Func 
-        str_Info_Err = ini.GetIniString(str_Section, str_KeyName, vbNullString)
+        str_DBType = ini.GetIniString(str_Section, str_KeyName, vbNullString)
 
         ' DataType
         On Error GoTo IniDefault
         ' A missing or non-numeric value raises a conversion error, which jumps to IniDefault and
         ' leaves gintDataBaseType unchanged; only 0 or 1 is kept, anything else becomes 0.
-        shrDBType = CShort(str_Info_Err)
-        If shrDBType = 0 Or shrDBType = 1 Then
+        shrDBType = CShort(str_DBType)
+        If shrDBType = gIsDataBaseMdb Or shrDBType = gIsDataBaseOracle Then
             gintDataBaseType = shrDBType
         Else
-            gintDataBaseType = 0
+            gintDataBaseType = gIsDataBaseMdb
         End If
 ' Reached both after a successful conversion and after a conversion error.
 IniDefault:
@@ -234,7 +229,7 @@ IniDefault:
         'DataBase Type Control
         '-------------------------------------------------------------------------------
         '将来的にSQLServerを使用する可能性があるので、入力しておく
-        gintDataBaseType = 0
+        gintDataBaseType = gIsDataBaseMdb
         '-------------------------------------------------------------------------------
 
         '-------------------------------------------------------------------------------
@@ -243,32 +238,24 @@ IniDefault:
         str_Section = "DataBase Control"
 
         str_KeyName = "PROVIDER"
-        str_Default = ""
-        str_Tmp = Space(256)
 
         ' Func 
         mstrDBProvider = ini.GetIniString(str_Section, str_KeyName, vbNullString)
 
         ' DBDriver
         str_KeyName = "DBDriver"
-        str_Default = ""
-        str_Tmp = Space(256)
 
         ' Func 
         mstrDBDriver = ini.GetIniString(str_Section, str_KeyName, vbNullString)
 
         ' DBServer
         str_KeyName = "DBServer"
-        str_Default = ""
-        str_Tmp = Space(256)
 
         ' Func 
         mstrDBServer = ini.GetIniString(str_Section, str_KeyName, vbNullString)
 
         ' DBSource
         str_KeyName = "DBSource"
-        str_Default = ""
-        str_Tmp = Space(256)
 
         ' アプリケーションデータのディレクトリのフルパスを取得する
         server_dir = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData
@@ -278,32 +265,24 @@ IniDefault:
 
         ' DBUserID
         str_KeyName = "DBUID"
-        str_Default = ""
-        str_Tmp = Space(256)
 
         ' Func 
         mstrDBUserID = ini.GetIniString(str_Section, str_KeyName, vbNullString)
 
         ' DBPassWord
         str_KeyName = "DBPWD"
-        str_Default = ""
-        str_Tmp = Space(256)
 
         ' Func 
         mstrDBPassWord = ini.GetIniString(str_Section, str_KeyName, vbNullString)
 
         ' DBName
         str_KeyName = "DBName"
-        str_Default = ""
-        str_Tmp = Space(256)
 
         ' Func 
         mstrDBName = ini.GetIniString(str_Section, str_KeyName, vbNullString)
 
         ' Download
         str_KeyName = "DBDump"
-        str_Default = ""
-        str_Tmp = Space(256)
 
         ' Func 
         mstrDBDump = ini.GetIniString(str_Section, str_KeyName, vbNullString)
@@ -314,16 +293,12 @@ IniDefault:
         str_Section = "Report DataBase Control"
 
         str_KeyName = "PROVIDER"
-        str_Default = ""
-        str_Tmp = Space(256)
 
         ' Func 
         int_DBDriver = ini.GetIniString(str_Section, str_KeyName, vbNullString)
 
         ' DBSource
         str_KeyName = "DBSource"
-        str_Default = ""
-        str_Tmp = Space(256)
 
         ' Func 
         int_DBName = ini.GetIniString(str_Section, str_KeyName, vbNullString)
@@ -339,8 +314,6 @@ IniDefault:
         str_Section = "EXCEL Control"
 
         str_KeyName = "TemplatePath"
-        str_Default = ""
-        str_Tmp = Space(256)
 
         gstrExcelTemplatePath = ini.GetIniString(str_Section, str_KeyName, vbNullString)
 
@@ -424,7 +397,7 @@ IniDefault:
     '-------------------------------------------------------------------------------
     Public Sub gsubADOErrMessage(ByRef strTitle As String, ByRef strError As String)
         ' 文字列型変数の定義
-        Dim str_Msg As String, i_Result As Short
+        Dim str_Msg As String
         Dim strMsg As String     ' システムエラー書き出しメッセージ
 
         str_Msg = ""
@@ -449,7 +422,7 @@ IniDefault:
         str_Msg = str_Msg & strMsg & vbCrLf
 
         ' メッセージボックスを表示 
-        i_Result = MsgBox(str_Msg, vbCritical, strTitle)
+        MsgBox(str_Msg, vbCritical, strTitle)
 
     End Sub
 
