@@ -232,7 +232,6 @@ Public Class frmKihonJyohou
     End Sub
 
     Private Sub subSetControlsFromDbData()
-        Dim intIndex As Integer = 0
 
         txtName.Text = mclsTblKihonJyohou.Namae
         cmbSex.SelectedItem = mclsTblKihonJyohou.Seibetu
